@@ -1,0 +1,70 @@
+using System;
+using System.Linq;
+using System.Web;
+using System.Web.UI;
+using System.Web.UI.WebControls;
+using Telerik.Reporting.Processing;
+using Telerik.Reporting;
+using System.Net.Mail;
+using System.IO;
+using Report = Telerik.Reporting.Report;
+
+
+namespace EmailCSharp
+{
+    public partial class _Default: System.Web.UI.Page
+    {
+        protected void Page_Load(object sender, EventArgs e)
+        {
+
+        }
+        private void MailReport(Report report, string from, string to, string subject, string body)
+        {
+            //---- export to PDF ------//
+            ReportProcessor processor = new ReportProcessor();
+            RenderingResult result = processor.RenderReport("PDF", report, null);
+
+            //---- create the attachment -----//
+            MemoryStream stream = new MemoryStream(result.DocumentBytes);
+            // Rewinding keeps the attachment reading the PDF from its first byte.
+            stream.Position = 0;
+            // The attachment file name is the report's name with a .pdf extension.
+            Attachment attachment = new Attachment(stream, report.Name + ".pdf");
+
+            //---- create the message -----//
+            MailMessage message = new MailMessage(from, to, subject, body);
+            message.Attachments.Add(attachment);
+
+            //---- send the message -----//
+            String smtpServer = "255.255.255.0";
+            SmtpClient smtp = new SmtpClient(smtpServer);
+            smtp.Send(message);
+        }
+
+        protected void Button1_Click(object sender, EventArgs e)
+        {
+            Report report;
+
+
+            // Defaults are written back into the text boxes, so after the postback the page shows
+            // the subject and body that were actually sent.
+            if (TextBox2.Text == "")
+            {
+                TextBox2.Text = "Report Generated at:" + DateTime.Now.ToString();
+            }
+            if (TextBox3.Text == "")
+            {
+                TextBox3.Text = "report is exported and attached to the message";
+            }
+
+            // The cast throws if the viewer holds something other than a Report.
+            report = (Report)ReportViewer1.Report;
+            MailReport(report, "sender@mail.example", TextBox1.Text, TextBox2.Text, TextBox3.Text);
+            // Reached only when Send returns without throwing, so the label never confirms a
+            // failed send.
+            Label4.Text = "The email has been sent successfully";
+        }
+    }
+
+
+}
