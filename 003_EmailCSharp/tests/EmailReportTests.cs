@@ -1,0 +1,42 @@
+using System;
+using ClassLibrary1;
+using Telerik.Reporting.Processing;
+using Xunit;
+
+namespace EmailCSharp.Tests
+{
+    // Needs the seeded database that start.sh loads from AdventureWorks.sql.
+    public class EmailReportTests
+    {
+        private static string[] RenderPages()
+        {
+            var result = new ReportProcessor().RenderReport("PDF", new EmailReport(), null);
+            return PdfText.Read(result.DocumentBytes).Split('\f');
+        }
+
+        [Fact]
+        public void ShowsEveryRowAndSumsSalesPersonIDPerPage()
+        {
+            string[] pages = RenderPages();
+
+            Assert.Contains("275 2 4100.00 " + new DateTime(2026, 1, 15).ToString("d"), pages[0]);
+            Assert.Contains("278 6 500.00 " + new DateTime(2026, 4, 10).ToString("d"), pages[0]);
+            Assert.Contains("1 of 2", pages[0]);
+            Assert.Contains("1106", pages[0]);
+            Assert.Contains("280 1 5000.00 " + new DateTime(2026, 6, 30).ToString("d"), pages[1]);
+            Assert.Contains("559", pages[1]);
+        }
+
+        [Fact]
+        public void CaptionsShowOncePerPage()
+        {
+            string[] pages = RenderPages();
+
+            foreach (string page in new[] { pages[0], pages[1] })
+            {
+                Assert.Single(page.Split('\n'), line => line == "SalesPersonID TerritoryID Bonus ModifiedDate");
+                Assert.Single(page.Split('\n'), line => line == "EmailReport");
+            }
+        }
+    }
+}
