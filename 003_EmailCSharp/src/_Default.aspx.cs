@@ -36,7 +36,7 @@ namespace EmailCSharp
             message.Attachments.Add(attachment);
 
             //---- send the message -----//
-            String smtpServer = "255.255.255.0";
+            String smtpServer = System.Configuration.ConfigurationManager.AppSettings["SmtpServer"];
             SmtpClient smtp = new SmtpClient(smtpServer);
             smtp.Send(message);
         }
