@@ -5,7 +5,7 @@ using System.Drawing;
 
 namespace Telerik.Reporting.Drawing
 {
-    public enum UnitType { Cm, Mm, Inch, Point }
+    public enum UnitType { Cm, Point }
 
     public struct Unit
     {
@@ -16,13 +16,7 @@ namespace Telerik.Reporting.Drawing
 
         internal double ToPoints()
         {
-            switch (Type)
-            {
-                case UnitType.Cm: return Value * 72 / 2.54;
-                case UnitType.Mm: return Value * 72 / 25.4;
-                case UnitType.Inch: return Value * 72;
-                default: return Value;
-            }
+            return Type == UnitType.Cm ? Value * 72 / 2.54 : Value;
         }
     }
 
@@ -40,9 +34,9 @@ namespace Telerik.Reporting.Drawing
         public Unit Height { get; }
     }
 
-    public enum HorizontalAlign { Left, Center, Right }
+    public enum HorizontalAlign { Left, Right }
 
-    public enum VerticalAlign { Top, Middle, Bottom }
+    public enum VerticalAlign { Top, Middle }
 
     public class Font
     {
@@ -100,7 +94,7 @@ namespace Telerik.Reporting.Drawing
 
 namespace Telerik.Reporting.Drawing.Shapes
 {
-    public enum LineDirection { NS, EW, NE, NW }
+    public enum LineDirection { EW }
 
     public class LineShape
     {

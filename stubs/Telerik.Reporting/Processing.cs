@@ -113,14 +113,14 @@ namespace Telerik.Reporting.Processing
             var output = new List<PageOutput>();
             for (int i = 0; i < pages.Count; i++)
             {
-                var page = new PageOutput { Width = pageWidth, Height = pageHeight };
+                var pageOutput = new PageOutput { Width = pageWidth, Height = pageHeight };
                 if (pageHeader != null && (i > 0 || pageHeader.PrintOnFirstPage))
-                    page.Items.AddRange(ProcessSection(pageHeader, null, top, i).Items);
+                    pageOutput.Items.AddRange(ProcessSection(pageHeader, null, top, i).Items);
                 foreach (var band in pages[i].Bands)
-                    page.Items.AddRange(band.Items);
+                    pageOutput.Items.AddRange(band.Items);
                 if (pageFooter != null)
-                    page.Items.AddRange(ProcessSection(pageFooter, null, limit, i).Items);
-                output.Add(page);
+                    pageOutput.Items.AddRange(ProcessSection(pageFooter, null, limit, i).Items);
+                output.Add(pageOutput);
             }
             return output;
         }
@@ -335,11 +335,8 @@ namespace Telerik.Reporting.Processing
                         for (int i = 0; i < item.Lines.Count; i++)
                         {
                             double x = item.X;
-                            if (item.Align != HorizontalAlign.Left)
-                            {
-                                double free = item.Width - graphics.MeasureString(item.Lines[i], font).Width;
-                                x += item.Align == HorizontalAlign.Right ? free : free / 2;
-                            }
+                            if (item.Align == HorizontalAlign.Right)
+                                x += item.Width - graphics.MeasureString(item.Lines[i], font).Width;
                             graphics.DrawString(item.Lines[i], font, XBrushes.Black, x, item.Y + i * item.LineHeight, XStringFormats.TopLeft);
                         }
                     }
