@@ -99,7 +99,7 @@ namespace Telerik.Reporting.Processing
         {
             rows = ReportRows();
             foreach (var filter in report.Filters)
-                rows = rows.Where(r => AreEqual(Evaluate(filter.Expression, r, null, -1), Evaluate(filter.Value, r, null, -1))).ToList();
+                rows = rows.Where(r => AreEqual(Evaluate(filter.Expression, r, -1), Evaluate(filter.Value, r, -1))).ToList();
 
             var group = report.Groups.FirstOrDefault();
             NewPage();
@@ -175,7 +175,7 @@ namespace Telerik.Reporting.Processing
                 var textBox = item as Reporting.TextBox;
                 if (textBox != null)
                 {
-                    var processed = new TextBox { Text = Format(textBox.Format, Evaluate(textBox.Value, row, pageIndex < 0 ? null : pages[pageIndex], pageIndex)) };
+                    var processed = new TextBox { Text = Format(textBox.Format, Evaluate(textBox.Value, row, pageIndex)) };
                     textBox.OnItemDataBound(processed);
                     var rule = report.StyleSheet.FirstOrDefault(r => r.Selectors.OfType<StyleSelector>().Any(s => s.StyleName == item.StyleName));
                     output.FontSize = rule != null && rule.Style.Font.Size.Value > 0 ? rule.Style.Font.Size.ToPoints() : 10;
@@ -240,12 +240,12 @@ namespace Telerik.Reporting.Processing
         /// Fields.X, Parameters.X, NOW(), PageNumber, PageCount, Sum(Fields.X) over the page's rows
         /// (over all rows outside the page header and footer).
         /// </summary>
-        private object Evaluate(string expression, DataRow row, Page inPage, int pageIndex)
+        private object Evaluate(string expression, DataRow row, int pageIndex)
         {
             if (expression == null || !expression.StartsWith("=")) return expression;
             var terms = SplitTerms(expression.Substring(1));
-            if (terms.Count == 1) return Term(terms[0], row, inPage, pageIndex);
-            return string.Concat(terms.Select(t => Convert.ToString(Term(t, row, inPage, pageIndex), CultureInfo.CurrentCulture)));
+            if (terms.Count == 1) return Term(terms[0], row, pageIndex);
+            return string.Concat(terms.Select(t => Convert.ToString(Term(t, row, pageIndex), CultureInfo.CurrentCulture)));
         }
 
         private static List<string> SplitTerms(string expression)
@@ -266,7 +266,7 @@ namespace Telerik.Reporting.Processing
             return terms;
         }
 
-        private object Term(string term, DataRow row, Page inPage, int pageIndex)
+        private object Term(string term, DataRow row, int pageIndex)
         {
             term = term.Trim();
             if (term.Length >= 2 && term.StartsWith("'") && term.EndsWith("'")) return term.Substring(1, term.Length - 2);
@@ -285,9 +285,9 @@ namespace Telerik.Reporting.Processing
             {
                 string inner = term.Substring(4, term.Length - 5);
                 decimal sum = 0;
-                foreach (var r in inPage != null ? inPage.Rows : rows)
+                foreach (var r in pageIndex < 0 ? rows : pages[pageIndex].Rows)
                 {
-                    var value = Term(inner, r, inPage, pageIndex);
+                    var value = Term(inner, r, pageIndex);
                     if (value != null) sum += Convert.ToDecimal(value, CultureInfo.InvariantCulture);
                 }
                 return sum;
