@@ -55,9 +55,10 @@ namespace ClassLibrary1
             }
             catch (System.Exception ex)
             {
-                // A failed load is only written to debug output; the report still builds and
-                // renders with whatever rows the table holds, possibly none.
+                // A failed load is written to debug output and handed on to the caller, so it is
+                // never rendered as a report without rows.
                 System.Diagnostics.Debug.WriteLine(ex.Message);
+                throw;
             }
         }
                

@@ -229,9 +229,10 @@ Public Class Report1
             ' never narrowed.
             Me.AdventureWorksDataSetTableAdapter1.Fill(Me.AdventureWorksDataSet.AdventureWorksDataSetTable)
         Catch ex As System.Exception
-            ' If the fill fails, only the message reaches debug output, and the report renders
-            ' from an empty table.
+            ' If the fill fails, the message reaches debug output and the error the caller, so
+            ' it is never rendered as an empty table.
             System.Diagnostics.Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 End Class

@@ -33,12 +33,13 @@ Public Class Testing
 
         'Add any initialization after the InitializeComponent() call.
         Try
-            ' A failed fill is only written to debug output, so the report still builds, with an
-            ' empty table.
+            ' A failed fill is written to debug output and handed on to the caller, so the report
+            ' is never built with an empty table.
             Me.AdventureWorksDataSetTableAdapter1.Fill(Me.AdventureWorksDataSet.AdventureWorksDataSetTable)
 
         Catch ex As System.Exception
             System.Diagnostics.Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 

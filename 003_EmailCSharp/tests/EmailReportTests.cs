@@ -1,4 +1,5 @@
 using System;
+using System.IO;
 using ClassLibrary1;
 using Telerik.Reporting.Processing;
 using Xunit;
@@ -37,6 +38,31 @@ namespace EmailCSharp.Tests
                 Assert.Single(page.Split('\n'), line => line == "SalesPersonID TerritoryID Bonus ModifiedDate");
                 Assert.Single(page.Split('\n'), line => line == "EmailReport");
             }
+        }
+
+        [Fact]
+        public void AFailedLoadReachesTheCaller()
+        {
+            // The same configuration, with the database on a port where nothing listens.
+            AppDomainSetup setup = AppDomain.CurrentDomain.SetupInformation;
+            string config = Path.GetTempFileName();
+            File.WriteAllText(config, File.ReadAllText(setup.ConfigurationFile).Replace("Port=5432", "Port=1"));
+            setup.ConfigurationFile = config;
+            AppDomain domain = AppDomain.CreateDomain("unreachable", null, setup);
+            try
+            {
+                Assert.ThrowsAny<Exception>(() => domain.DoCallBack(CreateReport));
+            }
+            finally
+            {
+                AppDomain.Unload(domain);
+                File.Delete(config);
+            }
+        }
+
+        private static void CreateReport()
+        {
+            new EmailReport();
         }
     }
 }
