@@ -185,7 +185,7 @@ namespace ClassLibrary1
             this.textBox1.Name = "textBox1";
             this.textBox1.Size = new Telerik.Reporting.Drawing.SizeU(new Telerik.Reporting.Drawing.Unit(6.1735453605651855, Telerik.Reporting.Drawing.UnitType.Cm), new Telerik.Reporting.Drawing.Unit(0.6000000238418579, Telerik.Reporting.Drawing.UnitType.Cm));
             this.textBox1.StyleName = "PageInfo";
-            this.textBox1.Value = "=Sum(Fields.SalesPersonID)";
+            this.textBox1.Value = "=Sum(Fields.Bonus)";
             // 
             // reportHeader
             // 
@@ -355,7 +355,7 @@ namespace ClassLibrary1
 
         }
         /// <summary>
-        /// textBox1 sums SalesPersonID over the rows in scope, shown in the page footer.
+        /// textBox1 sums Bonus over the rows in scope, shown in the page footer.
         /// </summary>
         private TextBox textBox1;
         private Shape shape1;

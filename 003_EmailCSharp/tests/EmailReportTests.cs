@@ -16,16 +16,16 @@ namespace EmailCSharp.Tests
         }
 
         [Fact]
-        public void ShowsEveryRowAndSumsSalesPersonIDPerPage()
+        public void ShowsEveryRowAndSumsBonusPerPage()
         {
             string[] pages = RenderPages();
 
             Assert.Contains("275 2 4100.00 " + new DateTime(2026, 1, 15).ToString("d"), pages[0]);
             Assert.Contains("278 6 500.00 " + new DateTime(2026, 4, 10).ToString("d"), pages[0]);
             Assert.Contains("1 of 2", pages[0]);
-            Assert.Contains("1106", pages[0]);
+            Assert.Contains("9100.00", pages[0]);
             Assert.Contains("280 1 5000.00 " + new DateTime(2026, 6, 30).ToString("d"), pages[1]);
-            Assert.Contains("559", pages[1]);
+            Assert.Contains("11700.00", pages[1]);
         }
 
         [Fact]
