@@ -45,6 +45,12 @@ namespace EmailCSharp
         {
             Report report;
 
+            // A recipient that fails the validators sends nothing, also when the browser did not
+            // check it; the page then shows the validators' messages.
+            if (!Page.IsValid)
+            {
+                return;
+            }
 
             // Defaults are written back into the text boxes, so after the postback the page shows
             // the subject and body that were actually sent.
