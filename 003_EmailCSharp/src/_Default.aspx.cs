@@ -25,20 +25,27 @@ namespace EmailCSharp
             RenderingResult result = processor.RenderReport("PDF", report, null);
 
             //---- create the attachment -----//
-            MemoryStream stream = new MemoryStream(result.DocumentBytes);
-            // Rewinding keeps the attachment reading the PDF from its first byte.
-            stream.Position = 0;
-            // The attachment file name is the report's name with a .pdf extension.
-            Attachment attachment = new Attachment(stream, report.Name + ".pdf");
+            using (MemoryStream stream = new MemoryStream(result.DocumentBytes))
+            {
+                // Rewinding keeps the attachment reading the PDF from its first byte.
+                stream.Position = 0;
+                // The attachment file name is the report's name with a .pdf extension.
+                Attachment attachment = new Attachment(stream, report.Name + ".pdf");
 
-            //---- create the message -----//
-            MailMessage message = new MailMessage(from, to, subject, body);
-            message.Attachments.Add(attachment);
+                //---- create the message -----//
+                // Disposing the message disposes its attachment too.
+                using (MailMessage message = new MailMessage(from, to, subject, body))
+                {
+                    message.Attachments.Add(attachment);
 
-            //---- send the message -----//
-            String smtpServer = System.Configuration.ConfigurationManager.AppSettings["SmtpServer"];
-            SmtpClient smtp = new SmtpClient(smtpServer);
-            smtp.Send(message);
+                    //---- send the message -----//
+                    String smtpServer = System.Configuration.ConfigurationManager.AppSettings["SmtpServer"];
+                    using (SmtpClient smtp = new SmtpClient(smtpServer))
+                    {
+                        smtp.Send(message);
+                    }
+                }
+            }
         }
 
         protected void Button1_Click(object sender, EventArgs e)
