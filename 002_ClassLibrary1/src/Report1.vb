@@ -173,7 +173,7 @@ Public Class Report1
         'AdventureWorksDataSet
         '
         Me.AdventureWorksDataSet.DataSetName = "AdventureWorksDataSet"
-        Me.AdventureWorksDataSet.SchemaSerializationMode = System.Data.SchemaSerializationMode.[IncludeSchema]
+        Me.AdventureWorksDataSet.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
         '
         'AdventureWorksDataSetTableAdapter1
         '
