@@ -50,8 +50,6 @@ namespace EmailCSharp
 
         protected void Button1_Click(object sender, EventArgs e)
         {
-            Report report;
-
             // A recipient that fails the validators sends nothing, also when the browser did not
             // check it; the page then shows the validators' messages.
             if (!Page.IsValid)
@@ -71,7 +69,7 @@ namespace EmailCSharp
             }
 
             // The cast throws if the viewer holds something other than a Report.
-            report = (Report)ReportViewer1.Report;
+            Report report = (Report)ReportViewer1.Report;
             MailReport(report, "sender@mail.example", TextBox1.Text, TextBox2.Text, TextBox3.Text);
             // Reached only when Send returns without throwing, so the label never confirms a
             // failed send.
