@@ -19,7 +19,7 @@ SELECT 'CREATE ROLE adventureworks LOGIN PASSWORD ''adventureworks''' WHERE NOT 
 SELECT 'CREATE DATABASE adventureworks OWNER adventureworks' WHERE NOT EXISTS (SELECT FROM pg_database WHERE datname = 'adventureworks')\gexec
 SQL
 PGPASSWORD=adventureworks psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -U adventureworks -d adventureworks \
-  -f "$root/001_ClassLibrary1/src/AdventureWorks.sql" 2>&1 | grep -v NOTICE || true
+  -f "$root/ClassLibrary1/src/AdventureWorks.sql" 2>&1 | grep -v NOTICE || true
 
 # Mail server.
 mkdir -p "$root/mailbox/cur" "$root/mailbox/new" "$root/mailbox/tmp"
@@ -27,7 +27,7 @@ nohup /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 -c aiosmtpd.handlers.Mai
 echo $! >"$run/smtp.pid"
 
 # Web page.
-nohup fastcgi-mono-server4 /applications=/:"$root/003_EmailCSharp/src/" /socket=tcp:127.0.0.1:9000 >"$run/fastcgi.log" 2>&1 &
+nohup fastcgi-mono-server4 /applications=/:"$root/EmailCSharp/src/" /socket=tcp:127.0.0.1:9000 >"$run/fastcgi.log" 2>&1 &
 echo $! >"$run/fastcgi.pid"
 cat >"$run/nginx.conf" <<CONF
 worker_processes 1;
@@ -38,7 +38,7 @@ http {
   access_log off;
   server {
     listen 127.0.0.1:8080;
-    root $root/003_EmailCSharp/src;
+    root $root/EmailCSharp/src;
     location / {
       fastcgi_pass 127.0.0.1:9000;
       include /etc/nginx/fastcgi_params;

@@ -8,9 +8,9 @@ runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools
 results=$root/.run/results
 rm -rf "$results" && mkdir -p "$results"
 status=0
-for tests in 001_ClassLibrary1/tests/bin/Debug/net48/ClassLibrary1.Tests.dll \
-             002_ClassLibrary1/tests/bin/Debug/net48/App.Tests.dll \
-             003_EmailCSharp/tests/bin/Debug/net48/EmailCSharp.Tests.dll; do
+for tests in ClassLibrary1/tests/bin/Debug/net48/ClassLibrary1.Tests.dll \
+             App/tests/bin/Debug/net48/App.Tests.dll \
+             EmailCSharp/tests/bin/Debug/net48/EmailCSharp.Tests.dll; do
   mono "$runner" "$root/$tests" -noshadow -xml "$results/$(basename "$tests" .dll).xml" || status=1
 done
 passed=0 failed=0
