@@ -50,15 +50,12 @@ Namespace ClassLibrary1.Tests
 
         ' Mono's System.Web takes over the configuration of the process that makes an HttpContext, so
         ' each request runs in an AppDomain of its own, and the report is made before the request starts.
+        ' The domains stay loaded: after an unload, Mono at times crashes when the next domain starts Npgsql.
         Private Shared Function RenderInRequest(ByVal query As String) As String
             Dim domain As AppDomain = AppDomain.CreateDomain("request", Nothing, AppDomain.CurrentDomain.SetupInformation)
-            Try
-                domain.SetData("query", query)
-                domain.DoCallBack(AddressOf RenderInDomain)
-                Return CStr(domain.GetData("text")).Replace(vbLf, "")
-            Finally
-                AppDomain.Unload(domain)
-            End Try
+            domain.SetData("query", query)
+            domain.DoCallBack(AddressOf RenderInDomain)
+            Return CStr(domain.GetData("text")).Replace(vbLf, "")
         End Function
 
         Private Shared Sub RenderInDomain()
